@@ -359,7 +359,7 @@ Partial Public Class Form1
 					strTextAngle1 = -dblSymbolWide
 			End Select
 
-			strWriteBuff.Append("ch " & CStr(dblX(shotLoopCount)) & " " & CStr(dblY(shotLoopCount)) & strTextAngle0 & strTextAngle1 & Chr(34) & strTextSymbol & CStr(Val(TextBox2.Text) + shotLoopCount - 1) & Chr(13) & Chr(10))
+			strWriteBuff.Append("ch " & CStr(dblX(shotLoopCount)) & " " & CStr(dblY(shotLoopCount)) & " " & Trim(strTextAngle0) & " " & Trim(strTextAngle1) & " " & Chr(34) & strTextSymbol & CStr(Val(TextBox2.Text) + shotLoopCount - 1) & Chr(13) & Chr(10))
 			ProgressBar1.Value = shotLoopCount	
 		Next 
 		' The For loop leaves shotLoopCount one past lngCount, hence minus 2. Start 5 with 3
@@ -469,27 +469,26 @@ Partial Public Class Form1
 				Select Case Count
 					Case 1
 						strat_No = 1
-					' The last index closes any run still open.
-					Case UBound(dblX)
-						If Flg1 = True Then
-							Flg2 = True
-							end_No = Count
-						End If
 					Case Else
 						If dblY(strat_No) = dblY(Count) Then
 							end_No = Count
 							Flg1 = True
 						ElseIf Flg1 = True Then 
 							If strat_No <> end_No Then Flg2 = True
+						Else
+							' A value that starts no run is where the next run may start.
+							strat_No = Count
 						End If
 				End Select
+				' The last index closes any run still open.
+				If Count = UBound(dblX) AndAlso Flg1 = True Then Flg2 = True
 				If Flg2 = True Then
 					Flg1 = False 'フラグクリア 'X値が同じ要素が連続である場合
 					
 					Call DblSort(dblX, dblY, strat_No, end_No) 'データの並べ替え
 					If RadioButton6.Checked = True Then
 					Else
-						Call DataSwap(dblY, strat_No, end_No) 'データの並べ替え
+						Call DataSwap(dblX, strat_No, end_No) 'データの並べ替え
 					End If
 					' The next run begins at the element that broke this one.
 					strat_No = Count 'ループカウントをX値が同じ要素が連続にセットする
@@ -503,19 +502,19 @@ Partial Public Class Form1
 				Select Case Count
 					Case 1
 						strat_No = 1
-					Case UBound(dblX)
-						If Flg1 = True Then
-							Flg2 = True
-							end_No = Count
-						End If
 					Case Else
 						If dblX(strat_No) = dblX(Count) Then
 							end_No = Count
 							Flg1 = True
 						ElseIf Flg1 = True Then 
 							If strat_No <> end_No Then Flg2 = True
+						Else
+							' A value that starts no run is where the next run may start.
+							strat_No = Count
 						End If
 				End Select
+				' The last index closes any run still open.
+				If Count = UBound(dblX) AndAlso Flg1 = True Then Flg2 = True
 				If Flg2 = True Then
 					Flg1 = False 'フラグクリア 'X値が同じ要素が連続である場合
 					Call DblSort(dblY, dblX, strat_No, end_No) 'データの並べ替え
@@ -591,6 +590,7 @@ Partial Public Class Form1
 							PrintLine(UP, New Object() {strError.ToString})
 						Catch fileEx As FileNotFoundException
 						Finally
+							FileClose(UP)
 							Me.Close()
 						End Try
 						Exit Sub
