@@ -341,7 +341,7 @@ Partial Public Class Form1
 		dblMaxCount = UBound(dblX)
 		ProgressBar1.Maximum = lngCount
 		For shotLoopCount = 1 To lngCount
-			dblSymbolWide = Moji_Wide(strTextSymbol & (Val(TextBox2.Text) + shotLoopCount - 1), ComboBox4.SelectedIndex, lgp)
+			dblSymbolWide = Moji_Wide(strTextSymbol & (Val(TextBox2.Text) + shotLoopCount - 1), ComboBox4.SelectedIndex + 1, lgp)
 			' The four list entries 0, 90, 180 and -90 map to the offset pairs (w, 0), (0, w),
 			' (-w, 0) and (0, -w). Nothing selected is treated as 0.
 			Select Case ComboBox1.SelectedIndex

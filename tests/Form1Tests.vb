@@ -39,7 +39,7 @@ Public Class Form1Tests
 	Public Sub NumbersCirclesAndSavesTheLastNumber()
 		Dim run As New FormRun(Drawing, Shipped())
 		run.Run()
-		Assert.Equal({"cn3", "cc4", "ch 10 20 1.25 0 ""1", "ch 30 10 1.25 0 ""2"}, run.Output())
+		Assert.Equal({"cn3", "cc4", "ch 10 20 1.5 0 ""1", "ch 30 10 1.5 0 ""2"}, run.Output())
 		Assert.Contains(" 2 ", Assert.Single(run.Messages))
 		Dim saved = run.Settings()
 		Assert.Equal(Shipped()(0), saved(0))
@@ -53,11 +53,11 @@ Public Class Form1Tests
 					   form.CheckBox2.Checked = False
 					   form.CheckBox3.Checked = True
 				   End Sub)
-		Assert.Equal({"ch 0 0 1.25 0 ""1", "ch 40 20 1.25 0 ""2"}, points.Output().Skip(2))
+		Assert.Equal({"ch 0 0 1.5 0 ""1", "ch 40 20 1.5 0 ""2"}, points.Output().Skip(2))
 
 		Dim both As New FormRun(Drawing, Shipped())
 		both.Run(Sub(form) form.CheckBox3.Checked = True)
-		Assert.Equal({"ch 10 20 1.25 0 ""1", "ch 30 10 1.25 0 ""2", "ch 40 20 1.25 0 ""3"}, both.Output().Skip(2))
+		Assert.Equal({"ch 10 20 1.5 0 ""1", "ch 30 10 1.5 0 ""2", "ch 40 20 1.5 0 ""3"}, both.Output().Skip(2))
 	End Sub
 
 	<Theory>
@@ -86,14 +86,15 @@ Public Class Form1Tests
 					   form.ComboBox3.SelectedIndex = 6
 					   form.ComboBox1.SelectedIndex = 1
 				   End Sub)
-		Assert.Equal({"cn5", "cc2", "ch 10 10 0 4.25 ""P5"}, chosen.Output())
+		Assert.Equal({"cn5", "cc2", "ch 10 10 0 5.25 ""P5"}, chosen.Output())
 
 		Dim turned As New FormRun(Circles("10 10"), Shipped())
 		turned.Run(Sub(form)
+					   form.ComboBox4.SelectedIndex = 0
 					   form.ComboBox3.SelectedIndex = 6
 					   form.ComboBox1.SelectedIndex = 2
 				   End Sub)
-		Assert.Equal({"cn3", "cc6", "ch 10 10 -1.25 0 ""1"}, turned.Output())
+		Assert.Equal({"cn1", "cc6", "ch 10 10 -1 0 ""1"}, turned.Output())
 	End Sub
 
 	<Fact>
@@ -102,7 +103,7 @@ Public Class Form1Tests
 		stored(6) = " 1 " : stored(18) = " 7 "
 		Dim run As New FormRun(Drawing, stored)
 		run.Run(Sub(form) Assert.Equal("8", form.TextBox2.Text))
-		Assert.Equal({"ch 10 20 1.25 0 ""8", "ch 30 10 1.25 0 ""9"}, run.Output().Skip(2))
+		Assert.Equal({"ch 10 20 1.5 0 ""8", "ch 30 10 1.5 0 ""9"}, run.Output().Skip(2))
 		Assert.Equal(9, Val(run.Settings()(18)))
 	End Sub
 
