@@ -23,7 +23,7 @@ Partial Public Class Form1
 	Dim strGenlg As String
 	Dim strGenly As String
 	Dim valDummy() As String
-	Dim blnEregurerMoji As Boolean
+	Dim blnIrregularMoji As Boolean
 	Dim strFileName As String
 	Dim blnCh As Boolean
 	Dim blnFile As Boolean
@@ -35,7 +35,7 @@ Partial Public Class Form1
 	Dim Wbuff As String
 	Dim Wbuff_2 As String
 	Dim lgp As Short
-	Dim strFile_Nmae As String '出力するファイル
+	Dim strFile_Name As String '出力するファイル
 	Dim intErrorNO As Short 'エラー番号
 	Dim intKeishiki As Short
 	Dim intShitahanare As Short
@@ -150,7 +150,7 @@ Partial Public Class Form1
 
 	Public Sub Get_jwc_temp()
 		blnCh = False
-		blnEregurerMoji = False
+		blnIrregularMoji = False
 		blnFile = False
 		Dim UP As Short
 		UP = FreeFile
@@ -205,7 +205,7 @@ Partial Public Class Form1
 							e = Mid(buff, 3, 2)
 							If e = CStr(0) Then
 								cn0 = Split(buff, " ", - 1, CompareMethod.Binary)
-								blnEregurerMoji = True
+								blnIrregularMoji = True
 								
 								strCn0 = buff
 								' Slot 0 of each size array held the line's own tag, so it is
@@ -217,7 +217,7 @@ Partial Public Class Form1
 								hcd(0) = cn0(3)
 							ElseIf e >= CStr(1) AndAlso e <= CStr(10) Then 
 								cn = Mid(buff, 3)
-								blnEregurerMoji = False
+								blnIrregularMoji = False
 							End If
 						End If
 					Case "cc"
@@ -432,7 +432,7 @@ Partial Public Class Form1
 		Dim Flg1 As Boolean
 		Dim Flg2 As Boolean
 		Dim Count As Short
-		Dim strat_No As Short
+		Dim start_No As Short
 		Dim end_No As Short
 		Dim Wdbl_X1(0) As Double
 		Dim Wdbl_X2(0) As Double
@@ -459,7 +459,7 @@ Partial Public Class Form1
 			End If
 		End If
 		' Walks the sorted list for runs of equal primary values and sorts each run on the other
-		' axis. strat_No is the run start and end_No its last equal index. Flg1 marks an open run
+		' axis. start_No is the run start and end_No its last equal index. Flg1 marks an open run
 		' and Flg2 a run ready to sort.
 		If RadioButton8.Checked = True Then
 			
@@ -468,16 +468,16 @@ Partial Public Class Form1
 				
 				Select Case Count
 					Case 1
-						strat_No = 1
+						start_No = 1
 					Case Else
-						If dblY(strat_No) = dblY(Count) Then
+						If dblY(start_No) = dblY(Count) Then
 							end_No = Count
 							Flg1 = True
 						ElseIf Flg1 = True Then 
-							If strat_No <> end_No Then Flg2 = True
+							If start_No <> end_No Then Flg2 = True
 						Else
 							' A value that starts no run is where the next run may start.
-							strat_No = Count
+							start_No = Count
 						End If
 				End Select
 				' The last index closes any run still open.
@@ -485,13 +485,13 @@ Partial Public Class Form1
 				If Flg2 = True Then
 					Flg1 = False 'フラグクリア 'X値が同じ要素が連続である場合
 					
-					Call DblSort(dblX, dblY, strat_No, end_No) 'データの並べ替え
+					Call DblSort(dblX, dblY, start_No, end_No) 'データの並べ替え
 					If RadioButton6.Checked = True Then
 					Else
-						Call DataSwap(dblX, strat_No, end_No) 'データの並べ替え
+						Call DataSwap(dblX, start_No, end_No) 'データの並べ替え
 					End If
 					' The next run begins at the element that broke this one.
-					strat_No = Count 'ループカウントをX値が同じ要素が連続にセットする
+					start_No = Count 'ループカウントをX値が同じ要素が連続にセットする
 					Flg2 = False
 				End If
 			Next Count
@@ -501,29 +501,29 @@ Partial Public Class Form1
 				
 				Select Case Count
 					Case 1
-						strat_No = 1
+						start_No = 1
 					Case Else
-						If dblX(strat_No) = dblX(Count) Then
+						If dblX(start_No) = dblX(Count) Then
 							end_No = Count
 							Flg1 = True
 						ElseIf Flg1 = True Then 
-							If strat_No <> end_No Then Flg2 = True
+							If start_No <> end_No Then Flg2 = True
 						Else
 							' A value that starts no run is where the next run may start.
-							strat_No = Count
+							start_No = Count
 						End If
 				End Select
 				' The last index closes any run still open.
 				If Count = UBound(dblX) AndAlso Flg1 = True Then Flg2 = True
 				If Flg2 = True Then
 					Flg1 = False 'フラグクリア 'X値が同じ要素が連続である場合
-					Call DblSort(dblY, dblX, strat_No, end_No) 'データの並べ替え
+					Call DblSort(dblY, dblX, start_No, end_No) 'データの並べ替え
 					
 					If RadioButton6.Checked = True Then
 					Else
-						Call DataSwap(dblY, strat_No, end_No) 'データの並べ替え
+						Call DataSwap(dblY, start_No, end_No) 'データの並べ替え
 					End If
-					strat_No = Count 'ループカウントをX値が同じ要素が連続にセットする
+					start_No = Count 'ループカウントをX値が同じ要素が連続にセットする
 					Flg2 = False
 				End If
 			Next Count
