@@ -289,7 +289,7 @@ Partial Public Class Form1
 		End If
 	End Function
 	
-	Public Function Moji_Wide(ByVal moji As String, ByVal Moji_No As Short, ByVal Glay As Short) As Double
+	Public Function Moji_Wide(ByVal moji As String, ByVal Moji_No As Short, ByVal Group_No As Short) As Double
 		Dim i As Short
 		Dim mojiCount As Short
 		Dim Moji_List As Short
@@ -429,8 +429,8 @@ Partial Public Class Form1
 	End Sub
 	
 	Public Sub Second_Sort()
-		Dim Flg1 As Boolean
-		Dim Flg2 As Boolean
+		Dim blnRunOpen As Boolean
+		Dim blnRunReady As Boolean
 		Dim Count As Short
 		Dim start_No As Short
 		Dim end_No As Short
@@ -459,8 +459,7 @@ Partial Public Class Form1
 			End If
 		End If
 		' Walks the sorted list for runs of equal primary values and sorts each run on the other
-		' axis. start_No is the run start and end_No its last equal index. Flg1 marks an open run
-		' and Flg2 a run ready to sort.
+		' axis. start_No is the run start and end_No its last equal index.
 		If RadioButton8.Checked = True Then
 			
 			For Count = 1 To Count2 'line_data_max
@@ -472,18 +471,18 @@ Partial Public Class Form1
 					Case Else
 						If dblY(start_No) = dblY(Count) Then
 							end_No = Count
-							Flg1 = True
-						ElseIf Flg1 = True Then 
-							If start_No <> end_No Then Flg2 = True
+							blnRunOpen = True
+						ElseIf blnRunOpen = True Then 
+							If start_No <> end_No Then blnRunReady = True
 						Else
 							' A value that starts no run is where the next run may start.
 							start_No = Count
 						End If
 				End Select
 				' The last index closes any run still open.
-				If Count = UBound(dblX) AndAlso Flg1 = True Then Flg2 = True
-				If Flg2 = True Then
-					Flg1 = False 'フラグクリア 'X値が同じ要素が連続である場合
+				If Count = UBound(dblX) AndAlso blnRunOpen = True Then blnRunReady = True
+				If blnRunReady = True Then
+					blnRunOpen = False 'フラグクリア 'X値が同じ要素が連続である場合
 					
 					Call DblSort(dblX, dblY, start_No, end_No) 'データの並べ替え
 					If RadioButton6.Checked = True Then
@@ -492,7 +491,7 @@ Partial Public Class Form1
 					End If
 					' The next run begins at the element that broke this one.
 					start_No = Count 'ループカウントをX値が同じ要素が連続にセットする
-					Flg2 = False
+					blnRunReady = False
 				End If
 			Next Count
 		Else
@@ -505,18 +504,18 @@ Partial Public Class Form1
 					Case Else
 						If dblX(start_No) = dblX(Count) Then
 							end_No = Count
-							Flg1 = True
-						ElseIf Flg1 = True Then 
-							If start_No <> end_No Then Flg2 = True
+							blnRunOpen = True
+						ElseIf blnRunOpen = True Then 
+							If start_No <> end_No Then blnRunReady = True
 						Else
 							' A value that starts no run is where the next run may start.
 							start_No = Count
 						End If
 				End Select
 				' The last index closes any run still open.
-				If Count = UBound(dblX) AndAlso Flg1 = True Then Flg2 = True
-				If Flg2 = True Then
-					Flg1 = False 'フラグクリア 'X値が同じ要素が連続である場合
+				If Count = UBound(dblX) AndAlso blnRunOpen = True Then blnRunReady = True
+				If blnRunReady = True Then
+					blnRunOpen = False 'フラグクリア 'X値が同じ要素が連続である場合
 					Call DblSort(dblY, dblX, start_No, end_No) 'データの並べ替え
 					
 					If RadioButton6.Checked = True Then
@@ -524,7 +523,7 @@ Partial Public Class Form1
 						Call DataSwap(dblY, start_No, end_No) 'データの並べ替え
 					End If
 					start_No = Count 'ループカウントをX値が同じ要素が連続にセットする
-					Flg2 = False
+					blnRunReady = False
 				End If
 			Next Count
 		End If
@@ -542,11 +541,11 @@ Partial Public Class Form1
 		Next 
 	End Sub
 	
-	Private Sub Swap(ByRef garDbl1 As Double, ByRef garDbl2 As Double)
-		Dim garDblWork As Double
-		garDblWork = garDbl1
-		garDbl1 = garDbl2
-		garDbl2 = garDblWork
+	Private Sub Swap(ByRef dbl1 As Double, ByRef dbl2 As Double)
+		Dim dblWork As Double
+		dblWork = dbl1
+		dbl1 = dbl2
+		dbl2 = dblWork
 	End Sub
 	
 	Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
