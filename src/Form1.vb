@@ -292,20 +292,18 @@ Partial Public Class Form1
 	Public Function Moji_Wide(ByVal moji As String, ByVal Moji_No As Short, ByVal Group_No As Short) As Double
 		Dim i As Short
 		Dim mojiCount As Short
-		Dim Moji_List As Short
 		' Every character counts once, and one that equals its own full-width form counts a second
 		' time, so full-width characters weigh double. CR, LF, backslash and tab count once.
 		For i = 1 To Len(moji)
-			Moji_List = Moji_List + 1
+			mojiCount = mojiCount + 1
 			'UPGRADE_WARNING: オブジェクト StrConv() の既定のプロパティをロックしてください。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'をクリックしてください。
 			Select Case Mid(moji, i, 1)
 				Case Chr(13), Chr(10), Chr(92), Chr(9)
 					
 				Case StrConv(Mid(moji, i, 1), VbStrConv.Wide)
-					Moji_List = Moji_List + 1
+					mojiCount = mojiCount + 1
 			End Select
 		Next 
-		mojiCount = Moji_List
 		' Half the width of the text row: n characters plus n-1 gaps, times the group scale. For
 		' "P12" with width 2.5, gap 0 and scale 1: (3 × 2.5 + 2 × 0) × 1 / 2 = 3.75.
 		Moji_Wide = (mojiCount * Val(hcw(Moji_No)) + (mojiCount - 1) * Val(hcd(Moji_No))) * Val(hs(lgp)) / 2
@@ -314,9 +312,7 @@ Partial Public Class Form1
 	Public Sub Write_Moji()
 
 		Dim strTextSymbol As String
-		Dim strWideGene As String
 		Dim dblSymbolWide As Double
-		Dim dblSymbolFont As Double
 		Dim shotLoopCount As Short
 		Dim strTextAngle0 As String
 		Dim strTextAngle1 As String
@@ -388,7 +384,7 @@ Partial Public Class Form1
 		
 		'キーとなる中央の値を求める
 		If lngStart >= lngEnd Then Exit Sub
-		lngCenter = (lngStart + lngEnd) : lngCenter = lngCenter \ 2
+		lngCenter = (lngStart + lngEnd) \ 2
 		dblCenterArray = dblArray(lngCenter) 'キーとなる値
 		dblCenterArray_S = dblArray_S(lngCenter)
 		'キーとなる値を先頭の要素に移動
@@ -434,14 +430,6 @@ Partial Public Class Form1
 		Dim Count As Short
 		Dim start_No As Short
 		Dim end_No As Short
-		Dim Wdbl_X1(0) As Double
-		Dim Wdbl_X2(0) As Double
-		Dim Wdbl_X() As Double
-		ReDim Wdbl_X(0)
-		
-		Dim Count2 As Short
-		Count2 = UBound(dblY)
-		
 		If RadioButton1.Checked = True Then
 			Call DblSort(dblX, dblY, 1, UBound(dblX))
 			If RadioButton4.Checked = True Then
@@ -462,7 +450,7 @@ Partial Public Class Form1
 		' axis. start_No is the run start and end_No its last equal index.
 		If RadioButton8.Checked = True Then
 			
-			For Count = 1 To Count2 'line_data_max
+			For Count = 1 To UBound(dblY) 'line_data_max
 
 				
 				Select Case Count
@@ -495,7 +483,7 @@ Partial Public Class Form1
 				End If
 			Next Count
 		Else
-			For Count = 1 To Count2 'line_data_max
+			For Count = 1 To UBound(dblY) 'line_data_max
 				
 				
 				Select Case Count
