@@ -574,7 +574,7 @@ Partial Public Class Form1
 						UP = FreeFile
 						Try
 							FileOpen(UP, strOutPutFoldName & "temp.txt", OpenMode.Output, OpenAccess.Default, OpenShare.LockReadWrite)
-							PrintLine(UP, New Object() {strError.ToString})
+							PrintLine(UP, strError.ToString)
 						Catch fileEx As FileNotFoundException
 						Finally
 							FileClose(UP)
@@ -590,7 +590,7 @@ Partial Public Class Form1
 						UP = FreeFile
 						Try
 							FileOpen(UP, strOutPutFoldName & "temp.txt", OpenMode.Output, OpenAccess.Default, OpenShare.LockReadWrite)
-							PrintLine(UP, New Object() {strWriteBuff.ToString})
+							PrintLine(UP, strWriteBuff.ToString)
 							
 							FileClose()
 							MessageBox.Show("　　　　　     " & dblMaxCount & "   ヶ所処理しました。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -607,7 +607,7 @@ Partial Public Class Form1
 					UP = FreeFile
 					Try
 						FileOpen(UP, strOutPutFoldName & "temp.txt", OpenMode.Output, OpenAccess.Default, OpenShare.LockReadWrite)
-						PrintLine(UP, New Object() {strWriteBuff.ToString})
+						PrintLine(UP, strWriteBuff.ToString)
 						FileClose()
 
 						MessageBox.Show("　　　　　     " & dblMaxCount & "   ヶ所処理しました。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -695,25 +695,25 @@ Partial Public Class Form1
 			FileOpen(fp, strFoldName & "en_ren.dat", OpenMode.Output, OpenAccess.Write)
 
 			'書き込み
-			PrintLine(fp, New Object() {Me.Text})
-			PrintLine(fp, New Object() {TextBox1.Text})
-			PrintLine(fp, New Object() {TextBox2.Text})
-			PrintLine(fp, New Object() {CheckBox1.CheckState})
-			PrintLine(fp, New Object() {CheckBox2.CheckState})
-			PrintLine(fp, New Object() {CheckBox3.CheckState})
-			PrintLine(fp, New Object() {CheckBox4.CheckState})
-			PrintLine(fp, New Object() {ComboBox1.SelectedIndex})
-			PrintLine(fp, New Object() {ComboBox3.SelectedIndex})
-			PrintLine(fp, New Object() {ComboBox4.SelectedIndex})
-			PrintLine(fp, New Object() {RadioButton1.Checked})
-			PrintLine(fp, New Object() {RadioButton2.Checked})
-			PrintLine(fp, New Object() {RadioButton3.Checked})
-			PrintLine(fp, New Object() {RadioButton4.Checked})
-			PrintLine(fp, New Object() {RadioButton5.Checked})
-			PrintLine(fp, New Object() {RadioButton6.Checked})
-			PrintLine(fp, New Object() {RadioButton7.Checked})
-			PrintLine(fp, New Object() {RadioButton8.Checked})
-			PrintLine(fp, New Object() {lngEndCount})
+			PrintLine(fp, Me.Text)
+			PrintLine(fp, TextBox1.Text)
+			PrintLine(fp, TextBox2.Text)
+			PrintLine(fp, CheckBox1.CheckState)
+			PrintLine(fp, CheckBox2.CheckState)
+			PrintLine(fp, CheckBox3.CheckState)
+			PrintLine(fp, CheckBox4.CheckState)
+			PrintLine(fp, ComboBox1.SelectedIndex)
+			PrintLine(fp, ComboBox3.SelectedIndex)
+			PrintLine(fp, ComboBox4.SelectedIndex)
+			PrintLine(fp, RadioButton1.Checked)
+			PrintLine(fp, RadioButton2.Checked)
+			PrintLine(fp, RadioButton3.Checked)
+			PrintLine(fp, RadioButton4.Checked)
+			PrintLine(fp, RadioButton5.Checked)
+			PrintLine(fp, RadioButton6.Checked)
+			PrintLine(fp, RadioButton7.Checked)
+			PrintLine(fp, RadioButton8.Checked)
+			PrintLine(fp, lngEndCount)
 
 			
 
