@@ -200,10 +200,10 @@ Partial Public Class Form1
 					Case "cn"
 						' Lines beginning cn followed by a quote are left alone; only cn with a
 						' type number is parsed.
-						If Mid(buff, 1, 3) = "cn" & Chr(34) Then
+						If Mid(buff, 1, 3) = "cn" & ControlChars.Quote Then
 						Else
 							e = Mid(buff, 3, 2)
-							If e = CStr(0) Then
+							If e = "0" Then
 								cn0 = Split(buff, " ", - 1, CompareMethod.Binary)
 								blnIrregularMoji = True
 								
@@ -215,7 +215,7 @@ Partial Public Class Form1
 								hcw(0) = cn0(1)
 								hch(0) = cn0(2)
 								hcd(0) = cn0(3)
-							ElseIf e >= CStr(1) AndAlso e <= CStr(10) Then 
+							ElseIf e >= "1" AndAlso e <= "10" Then 
 								cn = Mid(buff, 3)
 								blnIrregularMoji = False
 							End If
@@ -257,7 +257,7 @@ Partial Public Class Form1
 			lgp = Val("&h" & Mid(lg(0), 3)) + 1
 			
 		Catch fnfe As FileNotFoundException
-			MsgBox("ファイル「jwc_temp.txt」がありません。" & Chr(13) & Chr(10) & "jwwの外部変形から起動してください。", MsgBoxStyle.Critical, Text)
+			MsgBox("ファイル「jwc_temp.txt」がありません。" & vbCrLf & "jwwの外部変形から起動してください。", MsgBoxStyle.Critical, Text)
 		Finally
 			FileClose(UP)
 		End Try
@@ -298,7 +298,7 @@ Partial Public Class Form1
 			mojiCount = mojiCount + 1
 			'UPGRADE_WARNING: オブジェクト StrConv() の既定のプロパティをロックしてください。 詳細については、'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'をクリックしてください。
 			Select Case Mid(moji, i, 1)
-				Case Chr(13), Chr(10), Chr(92), Chr(9)
+				Case vbCr, vbLf, "\", vbTab
 					
 				Case StrConv(Mid(moji, i, 1), VbStrConv.Wide)
 					mojiCount = mojiCount + 1
@@ -330,8 +330,8 @@ Partial Public Class Form1
 		shotContinuCount = CShort(Val(TextBox2.Text))
 
 		' The list shows 1 to 10 at indexes 0 to 9, so one is added for the written type number.
-		strWriteBuff.Append("cn" & ComboBox4.SelectedIndex + 1 & Chr(13) & Chr(10))
-		strWriteBuff.Append("cc" & ComboBox3.SelectedIndex & Chr(13) & Chr(10))
+		strWriteBuff.Append("cn" & ComboBox4.SelectedIndex + 1 & vbCrLf)
+		strWriteBuff.Append("cc" & ComboBox3.SelectedIndex & vbCrLf)
 
 		lngCount = UBound(dblX)
 		dblMaxCount = UBound(dblX)
@@ -355,7 +355,7 @@ Partial Public Class Form1
 					strTextAngle1 = -dblSymbolWide
 			End Select
 
-			strWriteBuff.Append("ch " & CStr(dblX(shotLoopCount)) & " " & CStr(dblY(shotLoopCount)) & " " & Trim(strTextAngle0) & " " & Trim(strTextAngle1) & " " & Chr(34) & strTextSymbol & CStr(Val(TextBox2.Text) + shotLoopCount - 1) & Chr(13) & Chr(10))
+			strWriteBuff.Append("ch " & dblX(shotLoopCount) & " " & dblY(shotLoopCount) & " " & Trim(strTextAngle0) & " " & Trim(strTextAngle1) & " " & ControlChars.Quote & strTextSymbol & (Val(TextBox2.Text) + shotLoopCount - 1) & vbCrLf)
 			ProgressBar1.Value = shotLoopCount	
 		Next 
 		' The For loop leaves shotLoopCount one past lngCount, hence minus 2. Start 5 with 3
@@ -566,9 +566,9 @@ Partial Public Class Form1
 					' On No, no numbers are written. temp.txt gets the duplicate centres instead,
 					' and the settings and last number are not saved.
 					If Msg_Result = DialogResult.No Then
-						strError.Append("lc9" & Chr(13) & Chr(10))
+						strError.Append("lc9" & vbCrLf)
 						For lngLoopCount = 1 To UBound(dblErrorX)
-							strError.Append("0 0 " & CStr(dblErrorX(lngLoopCount)) & " " & CStr(dblErrorY(lngLoopCount)) & Chr(13) & Chr(10))
+							strError.Append("0 0 " & dblErrorX(lngLoopCount) & " " & dblErrorY(lngLoopCount) & vbCrLf)
 
 						Next
 						UP = FreeFile
